@@ -5,7 +5,7 @@ Public Class Connection
     Public Function Is_Connected(Connection_String As String) As Boolean
         Dim DALROTIA_Connection As SqlConnection
         Try
-            DALROTIA_Connection = New SqlConnection(My.Settings.ConnectionString)
+            DALROTIA_Connection = New SqlConnection(Connection_String)
             DALROTIA_Connection.Open()
             DALROTIA_Connection.Close()
             Return True
