@@ -18,6 +18,14 @@ Public Class Form1
         End If
     End Sub
 
+    Private Sub BindingNavigatorPositionItem_KeyDown(sender As Object, e As KeyEventArgs) Handles BindingNavigatorPositionItem.KeyDown
+        ' Enter in the position box moves to that row (Mono's navigator leaves the box unread).
+        Dim position As Integer
+        If e.KeyCode = Keys.Enter AndAlso Integer.TryParse(Me.BindingNavigatorPositionItem.Text, position) Then
+            Me.TablaTestBindingSource.Position = position - 1
+        End If
+    End Sub
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.TablaTestTableAdapter.Fill(Me.DataSet1.TablaTest)
 

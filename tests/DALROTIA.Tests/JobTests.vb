@@ -31,6 +31,12 @@ Public Class JobTests
             form.BindingNavigatorMoveFirstItem.PerformClick()
             form.BindingNavigatorMoveNextItem.PerformClick()
             Assert.Equal("2", form.BindingNavigatorPositionItem.Text)
+            ' From the last row, a row number typed into the position box, then Enter.
+            form.BindingNavigatorMoveLastItem.PerformClick()
+            form.BindingNavigatorPositionItem.Text = (count - 1).ToString()
+            GetType(Windows.Forms.Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(form.BindingNavigatorPositionItem.TextBox, {New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+            Assert.Equal("uno", form.TestFieldTextBox.Text)
             ' ClearBeforeFill: filling again replaces the rows instead of adding them twice.
             form.TablaTestTableAdapter.Fill(form.DataSet1.TablaTest)
             Assert.Equal(count, form.DataSet1.TablaTest.Count)
@@ -39,6 +45,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub AddAndSave_InsertsTheRowAndShowsTheIdTheDatabaseGaveIt()
+        Dim lastId As Integer = StandIn.Seed("previo", 0D)
         Using form As New Form1()
             form.Show()
             form.BindingNavigatorAddNewItem.PerformClick()
@@ -46,6 +53,7 @@ Public Class JobTests
             Type(form, form.TestColumnTextBox, "7.25")
             form.TablaTestBindingNavigatorSaveItem.PerformClick()
             Dim id As Integer = CInt(form.IdTextBox.Text)
+            Assert.True(id > lastId)
             Dim saved As DataSet1.TablaTestRow = StandIn.Saved().Single(Function(row) row.id = id)
             Assert.Equal("nuevo", saved.testField)
             Assert.Equal(7.25D, saved.testColumn)
