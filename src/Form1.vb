@@ -27,6 +27,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' An emptied test Column box means no value (Mono's binding can't parse it, and keeps the focus there).
+        AddHandler Me.TestColumnTextBox.DataBindings("Text").Parse, Sub(box, value) If "".Equals(value.Value) Then value.Value = DBNull.Value
         Me.TablaTestTableAdapter.Fill(Me.DataSet1.TablaTest)
 
 

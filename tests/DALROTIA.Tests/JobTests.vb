@@ -61,15 +61,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub EditAndSave_WritesTheChangeToItsRow()
+    Public Sub EditAndSave_WritesTheChangesToItsRow()
         Dim id As Integer = StandIn.Seed("antes", 3D)
         Using form As Form1 = ShowAt(id)
             Type(form, form.TestFieldTextBox, "despues")
+            Type(form, form.TestColumnTextBox, "")
             form.TablaTestBindingNavigatorSaveItem.PerformClick()
         End Using
         Dim saved As DataSet1.TablaTestRow = StandIn.Saved().Single(Function(row) row.id = id)
         Assert.Equal("despues", saved.testField)
-        Assert.Equal(3D, saved.testColumn)
+        Assert.True(saved.IstestColumnNull())
     End Sub
 
     <Fact>
