@@ -1,7 +1,7 @@
 <Collection("Database")>
 Public Class JobTests
 
-    ' Types into a box as a person would: the box gets the focus, and leaving it validates it.
+    ' Types into a box as a person would: the box gets the focus and the text, and the save validates it.
     Private Shared Sub Type(form As Form1, box As Windows.Forms.TextBox, text As String)
         form.ActiveControl = box
         box.Text = text
