@@ -9,4 +9,4 @@ mkdir -p data
 dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll 14330 data/DALROTIA.db &
 trap "kill $!" EXIT
 for attempt in $(seq 50); do (echo > /dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
-if [ -n "$DISPLAY" ]; then mono src/bin/Debug/net48/DALROTIA.exe; else xvfb-run -a mono src/bin/Debug/net48/DALROTIA.exe; fi
+if [ -n "$DISPLAY" ]; then mono src/bin/Debug/net48/DALROTIA.exe; else xvfb-run -a -s -noreset mono src/bin/Debug/net48/DALROTIA.exe; fi
